@@ -512,7 +512,7 @@ Public Class frmMain
         orgtime = strSaveData(2)
         orgnote = strSaveData(3)
 
-        ClsSetting = New ClassSetting
+        ClsSetting = New TeltaRen_EmpoymentInput.ClassSetting
         Call ClsSetting.SetInfo(strSettingInfo)
         EmpInput = New EmploymentInput
         strProcData = EmpInput.MO_Call_Dialog(strKeepData, strSaveData, ClsSetting)
@@ -1053,8 +1053,8 @@ Public Class frmMain
         Dim newdata As Boolean
 
         Dim EmpInput As EmploymentInput
-        Dim obj As ClassSetting
-        obj = New ClassSetting
+        Dim obj As TeltaRen_EmpoymentInput.ClassSetting
+        obj = New TeltaRen_EmpoymentInput.ClassSetting
         obj.SetInfo(strSettingInfo)
 
         EmpInput = New EmploymentInput
