@@ -175,7 +175,7 @@ Public Class frmMain
             Exit Sub
         End If
 
-        strPath = CurDir
+        strPath = My.Application.Info.DirectoryPath.ToString
         strFile = "Savedata.dat"
 
         '対象データ設定
@@ -839,7 +839,7 @@ Public Class frmMain
         Dim strFile, strPath As String
         Dim strData(), strTempData(1) As String
 
-        strPath = CurDir
+        strPath = My.Application.Info.DirectoryPath.ToString
         strFile = "Savedata.dat"
 
         '対象データ設定
@@ -899,7 +899,7 @@ Public Class frmMain
         Dim strFile, strPath, strTemp As String
         Dim strData(), strTempData(1) As String
 
-        strPath = CurDir
+        strPath = My.Application.Info.DirectoryPath.ToString
         ' Month files are named with the year and a two-digit month, so 2010 and 3 give
         ' "201003.dat".
         strTemp = intYear & Format(intMonth, "00") & ".dat"

@@ -177,16 +177,16 @@ NextStep:
     End Sub
 
     Private Sub rbGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbGo.Click
-        ' AutoCheck is off, so Checked changes only through Check_State. Clicking the
-        ' already-selected mode does nothing.
-        If rbGo.Checked = True Then Exit Sub
+        ' The mode is tested on gl_blState, since Mono checks a clicked radio button before Click
+        ' even with AutoCheck off. Clicking the already-selected mode does nothing.
+        If gl_blState = True Then Exit Sub
 
         gl_blState = True
         Check_State()
     End Sub
 
     Private Sub rbHoliday_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbHoliday.Click
-        If rbHoliday.Checked = True Then Exit Sub
+        If gl_blState = False Then Exit Sub
 
         gl_blState = False
         Check_State()

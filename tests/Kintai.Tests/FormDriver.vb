@@ -15,6 +15,7 @@ Public Class DialogScript
     Private WithEvents tmr As New Timer With {.Interval = 50}
     ''' <summary>The text of every message box answered, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
+    Private failure As Exception
 
     Public Function Answer(ByVal strFormType As String, ByVal act As Action(Of Form)) As DialogScript
         steps.Enqueue(New KeyValuePair(Of String, Action(Of Form))(strFormType, act))
@@ -44,12 +45,23 @@ Public Class DialogScript
         If steps.Count = 0 Then
             tmr.Stop()
         ElseIf frm IsNot Nothing AndAlso frm.GetType().Name = steps.Peek().Key Then
-            steps.Dequeue().Value.Invoke(frm)
+            ' Posted, so that this tick returns and the timer goes on ticking while the step
+            ' opens a nested modal loop (Mono does not re-enter a busy timer).
+            Dim act As Action(Of Form) = steps.Dequeue().Value
+            frm.BeginInvoke(New MethodInvoker(Sub()
+                                                  Try
+                                                      act.Invoke(frm)
+                                                  Catch ex As Exception
+                                                      failure = ex
+                                                      frm.Close()
+                                                  End Try
+                                              End Sub))
         End If
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         tmr.Dispose()
+        If failure IsNot Nothing Then Throw New InvalidOperationException("A dialog step failed.", failure)
     End Sub
 
     ''' <summary>Finds a control or menu item by name anywhere on the form.</summary>

@@ -11,6 +11,8 @@ Public Class MainWindowTests
 
     Public Sub New()
         Installed.Windir()
+        ' Started from elsewhere, the program still keeps its files in its own folder.
+        Directory.SetCurrentDirectory(Path.GetTempPath())
         For Each strFile As String In Directory.GetFiles(strFolder, "*.dat")
             File.Delete(strFile)
         Next
@@ -25,6 +27,68 @@ Public Class MainWindowTests
 
     Private Sub ClickMenu(ByVal strName As String)
         DialogScript.Find(Of ToolStripMenuItem)(frm, strName).PerformClick()
+    End Sub
+
+    Private Shared Sub SetCombo(ByVal frm As Form, ByVal strName As String, ByVal strValue As String)
+        DialogScript.Find(Of ComboBox)(frm, strName).SelectedItem = strValue
+    End Sub
+
+    ''' <summary>Fills frmSetting: work 9:00-18:00, break 12:00-13:00, overtime 18:00-22:00, night 22:00-5:00.</summary>
+    Private Shared Sub FillSettings(ByVal frm As Form, ByVal strName As String)
+        DialogScript.Find(Of TextBox)(frm, "txtNo").Text = "1001"
+        DialogScript.Find(Of TextBox)(frm, "txtName").Text = strName
+        SetCombo(frm, "cboWorkTimeHour", "8")
+        SetCombo(frm, "cboWorkTimeMinute", "0")
+        SetCombo(frm, "cboBorderTime", "5:00")
+        SetCombo(frm, "cboWorkBegin", "9:00")
+        SetCombo(frm, "cboWorkEnd", "18:00")
+        SetCombo(frm, "cboOverBegin", "18:00")
+        SetCombo(frm, "cboOverEnd", "22:00")
+        SetCombo(frm, "cboNightBegin", "22:00")
+        SetCombo(frm, "cboNightEnd", "5:00")
+        DialogScript.Find(Of CheckBox)(frm, "chkBreak1").Checked = True
+        SetCombo(frm, "cboBreakBegin1", "12:00")
+        SetCombo(frm, "cboBreakEnd1", "13:00")
+    End Sub
+
+    Private Sub MakeSettings()
+        Using script As New DialogScript
+            script.Answer("frmSetting", Sub(f)
+                                            FillSettings(f, "山田太郎")
+                                            DialogScript.Click(f, "OK")
+                                        End Sub)
+            ClickMenu("miSetting")
+            Assert.True(script.Done)
+        End Using
+    End Sub
+
+    ''' <summary>Opens the input dialog on a row: double-click, or Enter when blnEnter is set.</summary>
+    Private Sub OpenDay(ByVal intRow As Integer, Optional ByVal blnEnter As Boolean = False)
+        Dim lv As ListView = DialogScript.Find(Of ListView)(frm, "lvMain")
+        lv.FocusedItem = lv.Items(intRow)
+        If blnEnter Then
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lv, {New KeyEventArgs(Keys.Enter)})
+        Else
+            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lv, {EventArgs.Empty})
+        End If
+    End Sub
+
+    Private Function RowText(ByVal intRow As Integer) As String
+        Dim item As ListViewItem = DialogScript.Find(Of ListView)(frm, "lvMain").Items(intRow)
+        Return String.Join(",", item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Take(10).Select(Function(x) x.Text))
+    End Function
+
+    ''' <summary>Enters a working day from strStart to strEnd on a row through frmInput.</summary>
+    Private Sub EnterDay(ByVal intRow As Integer, ByVal strStart As String, ByVal strEnd As String)
+        Using script As New DialogScript
+            script.Answer("frmInput", Sub(f)
+                                          SetCombo(f, "cbStart", strStart)
+                                          SetCombo(f, "cbEnd", strEnd)
+                                          DialogScript.Click(f, "OK")
+                                      End Sub)
+            OpenDay(intRow)
+            Assert.True(script.Done)
+        End Using
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -53,6 +117,95 @@ Public Class MainWindowTests
             Assert.True(script.Done)
             Assert.Equal("勤怠管理(Sample) バージョン 1.0.0.0", strShown)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub BasicSettingsAreSavedShownAndReadBackOnRestart()
+        StartMain()
+        Using script As New DialogScript
+            script.Answer("frmSetting", Sub(f)
+                                            FillSettings(f, "")
+                                            DialogScript.Click(f, "OK")
+                                        End Sub)
+            script.AnswerMessage("OK")
+            script.Answer("frmSetting", Sub(f)
+                                            DialogScript.Find(Of TextBox)(f, "txtName").Text = "山田太郎"
+                                            DialogScript.Click(f, "OK")
+                                        End Sub)
+            ClickMenu("miSetting")
+            Assert.True(script.Done)
+            Assert.StartsWith("氏名が入力されていません。", script.Messages(0))
+        End Using
+        Assert.Equal("氏名：山田太郎", DialogScript.Find(Of ToolStripStatusLabel)(frm, "ssStaffName").Text)
+        Assert.Contains("勤務時間,9:00,18:00,", File.ReadAllLines(Path.Combine(strFolder, "Setting2.dat")))
+        Assert.Contains("休憩時間1,12:00,13:00,", File.ReadAllLines(Path.Combine(strFolder, "Setting2.dat")))
+        Assert.Contains("社員番号,1001,", File.ReadAllLines(Path.Combine(strFolder, "Setting1.dat")))
+        Assert.True(File.Exists(Path.Combine(strFolder, "Savedata.dat")))
+
+        frm.Close()
+        StartMain()
+        Assert.Equal("社員番号：1001", DialogScript.Find(Of ToolStripStatusLabel)(frm, "ssStaffNum").Text)
+        Assert.Equal("氏名：山田太郎", DialogScript.Find(Of ToolStripStatusLabel)(frm, "ssStaffName").Text)
+    End Sub
+
+    <Fact>
+    Public Sub DailyEntryWorksOutTheHoursAndTotals()
+        StartMain()
+        Using script As New DialogScript
+            script.AnswerMessage("OK")
+            script.Answer("frmSetting", Sub(f) DialogScript.Click(f, "キャンセル"))
+            OpenDay(0)
+            Assert.True(script.Done)
+            Assert.StartsWith("基本設定がされていません。", script.Messages(0))
+        End Using
+        MakeSettings()
+
+        Dim strTitle As String = Nothing
+        Using script As New DialogScript
+            script.Answer("frmInput", Sub(f)
+                                          strTitle = f.Text
+                                          SetCombo(f, "cbStart", "9:00")
+                                          SetCombo(f, "cbEnd", "9:00")
+                                          DialogScript.Click(f, "OK")
+                                      End Sub)
+            script.AnswerMessage("OK")
+            script.Answer("frmInput", Sub(f)
+                                          SetCombo(f, "cbEnd", "20:00")
+                                          DialogScript.Click(f, "OK")
+                                      End Sub)
+            OpenDay(0)
+            Assert.True(script.Done)
+            Assert.StartsWith("出社時刻または退社時刻が正しくありません。", script.Messages(0))
+        End Using
+        Assert.Equal(Year(Now) & "/" & Month(Now) & "/1の勤怠入力", strTitle)
+        Assert.Equal("1,9:00,20:00,10.00,2.00,0.00,,,,", RowText(0))
+
+        EnterDay(1, "22:00", "5:00")
+        Assert.Equal("2,22:00,5:00,7.00,0.00,7.00,,,,", RowText(1))
+        Assert.Equal("17.0", DialogScript.Find(Of TextBox)(frm, "txtWorkTotal").Text)
+        Assert.Equal("2.0", DialogScript.Find(Of TextBox)(frm, "txtOverTotal").Text)
+        Assert.Equal("7.0", DialogScript.Find(Of TextBox)(frm, "txtNightTotal").Text)
+
+        Using script As New DialogScript
+            script.Answer("frmInput", Sub(f)
+                                          DialogScript.Find(Of RadioButton)(f, "rbHoliday").PerformClick()
+                                          SetCombo(f, "cbHoliday", "有休")
+                                          DialogScript.Click(f, "OK")
+                                      End Sub)
+            OpenDay(2, True)
+            script.Answer("frmInput", Sub(f)
+                                          SetCombo(f, "cbStart", "9:00")
+                                          SetCombo(f, "cbEnd", "13:00")
+                                          SetCombo(f, "cbHalfHoliday", "半日代休")
+                                          DialogScript.Click(f, "OK")
+                                      End Sub)
+            OpenDay(3, True)
+            Assert.True(script.Done)
+        End Using
+        Assert.Equal("3,有休,,,,,1,,,", RowText(2))
+        Assert.Equal("4,9:00,13:00,3.00,0.00,0.00,,0.5,,", RowText(3))
+        Assert.Equal("1.0", DialogScript.Find(Of TextBox)(frm, "txtOff1").Text)
+        Assert.Equal("0.5", DialogScript.Find(Of TextBox)(frm, "txtOff2").Text)
     End Sub
 
 End Class
