@@ -91,6 +91,19 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    Private Sub StartIn(ByVal strYearMonth As String)
+        File.WriteAllLines(Path.Combine(strFolder, "Savedata.dat"), {strYearMonth})
+        StartMain()
+    End Sub
+
+    Private Function ShownMonth() As String
+        Return DialogScript.Find(Of TextBox)(frm, "txtYear").Text & "/" & DialogScript.Find(Of TextBox)(frm, "txtMonth").Text
+    End Function
+
+    Private Sub ClickButton(ByVal strName As String)
+        DialogScript.Find(Of Button)(frm, strName).PerformClick()
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If frm IsNot Nothing Then
             frm.blnModify = False
@@ -206,6 +219,107 @@ Public Class MainWindowTests
         Assert.Equal("4,9:00,13:00,3.00,0.00,0.00,,0.5,,", RowText(3))
         Assert.Equal("1.0", DialogScript.Find(Of TextBox)(frm, "txtOff1").Text)
         Assert.Equal("0.5", DialogScript.Find(Of TextBox)(frm, "txtOff2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub MonthChangeRedrawsTheListAndAsksFirstWhenModified()
+        StartIn("2010,1,")
+        Dim lv As ListView = DialogScript.Find(Of ListView)(frm, "lvMain")
+        ClickButton("btnNext")
+        Assert.Equal("2010/2", ShownMonth())
+        Assert.Equal(Drawing.Color.Red, lv.Items(6).ForeColor)      ' Sunday 2/7
+        Assert.Equal(Drawing.Color.Blue, lv.Items(5).ForeColor)     ' Saturday 2/6
+        Assert.Equal(Drawing.Color.Red, lv.Items(10).ForeColor)     ' holiday 2/11
+        Assert.Equal(Drawing.Color.White, lv.Items(28).ForeColor)   ' no 2/29
+        Assert.Equal("", lv.Items(30).Text)
+        ClickButton("btnPrev")
+        ClickButton("btnPrev")
+        Assert.Equal("2009/12", ShownMonth())
+        ClickButton("btnThisMonth")     ' this year lies outside 2006-2012: the month stays
+        Assert.Equal("2009/12", ShownMonth())
+
+        Using script As New DialogScript
+            script.Answer("frmChangeMonth", Sub(f)
+                                                SetCombo(f, "cboYear", "2012")
+                                                SetCombo(f, "cboMonth", "5")
+                                                DialogScript.Click(f, "OK")
+                                            End Sub)
+            ClickButton("btnGo")
+            Assert.True(script.Done)
+        End Using
+        Assert.Equal("2012/5", ShownMonth())
+
+        MakeSettings()
+        EnterDay(0, "9:00", "18:00")
+        Using script As New DialogScript
+            script.AnswerMessage("Cancel")
+            ClickButton("btnNext")
+            Assert.Equal("2012/5", ShownMonth())
+            script.AnswerMessage("Yes")
+            ClickButton("btnNext")
+            Assert.Equal(2, script.Messages.Count)
+            Assert.StartsWith("データが更新されています。", script.Messages(1))
+        End Using
+        Assert.Equal("2012/6", ShownMonth())
+        Assert.Equal("1,9:00,18:00,8.00,0.00,0.00,,,,,", File.ReadAllLines(Path.Combine(strFolder, "201205.dat"))(0))
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesEveryFileAndTheRowsComeBack()
+        StartIn("2010,3,")
+        MakeSettings()
+        EnterDay(14, "9:00", "18:00")
+        ClickMenu("miTool_Save")
+        Assert.Equal("2010,3,", File.ReadAllLines(Path.Combine(strFolder, "Savedata.dat"))(0))
+        Assert.True(File.Exists(Path.Combine(strFolder, "Setting1.dat")))
+        Assert.Equal("15,9:00,18:00,8.00,0.00,0.00,,,,,", File.ReadAllLines(Path.Combine(strFolder, "201003.dat"))(14))
+
+        ClickButton("btnNext")
+        Assert.Equal("1,,,,,,,,,", RowText(0))
+        ClickButton("btnPrev")
+        Assert.Equal("15,9:00,18:00,8.00,0.00,0.00,,,,", RowText(14))
+        frm.Close()
+        StartMain()
+        Assert.Equal("2010/3", ShownMonth())
+        Assert.Equal("15,9:00,18:00,8.00,0.00,0.00,,,,", RowText(14))
+        Assert.Equal("8.0", DialogScript.Find(Of TextBox)(frm, "txtWorkTotal").Text)
+    End Sub
+
+    <Fact>
+    Public Sub ClearEmptiesEveryRowAfterOk()
+        StartIn("2010,3,")
+        MakeSettings()
+        EnterDay(0, "9:00", "20:00")
+        EnterDay(1, "9:00", "18:00")
+        Using script As New DialogScript
+            script.AnswerMessage("Cancel")
+            ClickButton("cmdClear")
+            Assert.Equal("18.0", DialogScript.Find(Of TextBox)(frm, "txtWorkTotal").Text)
+            script.AnswerMessage("OK")
+            ClickButton("cmdClear")
+            Assert.StartsWith("表示されている情報が全てクリアされます。", script.Messages(1))
+        End Using
+        Assert.Equal("1,,,,,,,,,", RowText(0))
+        Assert.Equal("2,,,,,,,,,", RowText(1))
+        Assert.Equal("0.0", DialogScript.Find(Of TextBox)(frm, "txtWorkTotal").Text)
+        Assert.Equal("0.0", DialogScript.Find(Of TextBox)(frm, "txtOverTotal").Text)
+    End Sub
+
+    <Fact>
+    Public Sub CloseAsksToSaveAndYesWritesTheMonth()
+        StartIn("2010,3,")
+        MakeSettings()
+        EnterDay(2, "9:00", "18:00")
+        Using script As New DialogScript
+            script.AnswerMessage("Cancel")
+            ClickMenu("miTool_Close")
+            Assert.True(frm.Visible)
+            script.AnswerMessage("Yes")
+            ClickMenu("miTool_Close")
+            Assert.StartsWith("データが更新されています。", script.Messages(1))
+        End Using
+        Assert.False(frm.Visible)
+        Assert.Equal("3,9:00,18:00,8.00,0.00,0.00,,,,,", File.ReadAllLines(Path.Combine(strFolder, "201003.dat"))(2))
     End Sub
 
 End Class
