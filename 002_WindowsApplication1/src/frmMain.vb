@@ -435,9 +435,9 @@ Public Class frmMain
             Exit Function
         End If
 
-        ' The file opens with the shell's default handler for .html. Printing and preview differ
-        ' only in the file name.
-        System.Diagnostics.Process.Start(strBrowseFile)
+        ' Mono does not hand a document to the desktop's handler, so the page goes to xdg-open with
+        ' a Unix path. Printing and preview differ only in the file name.
+        System.Diagnostics.Process.Start("xdg-open", """" & Replace(strBrowseFile, "\", "/") & """")
 
         Erase strPrintData
         Create_Print_Data = True

@@ -322,4 +322,30 @@ Public Class MainWindowTests
         Assert.Equal("3,9:00,18:00,8.00,0.00,0.00,,,,,", File.ReadAllLines(Path.Combine(strFolder, "201003.dat"))(2))
     End Sub
 
+    <Fact>
+    Public Sub PrintWritesTheMonthIntoPrintHtml()
+        Dim strPrint As String = Path.Combine(strFolder, "Print.html")
+        File.Delete(strPrint)
+        StartIn("2010,2,")
+        Using script As New DialogScript
+            script.AnswerMessage("OK")
+            script.Answer("frmSetting", Sub(f) DialogScript.Click(f, "キャンセル"))
+            ClickMenu("miPrint_Print")
+            Assert.True(script.Done)
+            Assert.StartsWith("基本設定がされていません。", script.Messages(0))
+        End Using
+        Assert.False(File.Exists(strPrint))
+
+        MakeSettings()
+        EnterDay(0, "9:00", "18:00")
+        ClickMenu("miPrint_Print")
+        Dim strHtml As String = File.ReadAllText(strPrint)
+        Assert.Contains("<td>1</td><td>9:00</td><td>18:00</td><td>8.00</td><td>0.00</td><td>0.00</td>", strHtml)
+        Assert.Contains("<td>29</td><td>――</td><td>――</td>", strHtml)
+        Assert.Contains("2010年2月", strHtml)
+        Assert.Contains("社員番号：1001　氏名：山田太郎", strHtml)
+        Assert.Contains("<td>8.0</td><td>0.0</td><td>0.0</td>", strHtml)
+        Assert.DoesNotContain("$MO_", strHtml)
+    End Sub
+
 End Class
