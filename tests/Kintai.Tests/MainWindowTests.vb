@@ -104,6 +104,17 @@ Public Class MainWindowTests
         DialogScript.Find(Of Button)(frm, strName).PerformClick()
     End Sub
 
+    ''' <summary>Before any settings exist, act shows the message and opens the settings dialog, cancelled here.</summary>
+    Private Sub ExpectNoSettings(ByVal act As Action)
+        Using script As New DialogScript
+            script.AnswerMessage("OK")
+            script.Answer("frmSetting", Sub(f) DialogScript.Click(f, "キャンセル"))
+            act()
+            Assert.True(script.Done)
+            Assert.StartsWith("基本設定がされていません。", script.Messages(0))
+        End Using
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If frm IsNot Nothing Then
             frm.blnModify = False
@@ -164,13 +175,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub DailyEntryWorksOutTheHoursAndTotals()
         StartMain()
-        Using script As New DialogScript
-            script.AnswerMessage("OK")
-            script.Answer("frmSetting", Sub(f) DialogScript.Click(f, "キャンセル"))
-            OpenDay(0)
-            Assert.True(script.Done)
-            Assert.StartsWith("基本設定がされていません。", script.Messages(0))
-        End Using
+        ExpectNoSettings(Sub() OpenDay(0))
         MakeSettings()
 
         Dim strTitle As String = Nothing
@@ -327,13 +332,7 @@ Public Class MainWindowTests
         Dim strPrint As String = Path.Combine(strFolder, "Print.html")
         File.Delete(strPrint)
         StartIn("2010,2,")
-        Using script As New DialogScript
-            script.AnswerMessage("OK")
-            script.Answer("frmSetting", Sub(f) DialogScript.Click(f, "キャンセル"))
-            ClickMenu("miPrint_Print")
-            Assert.True(script.Done)
-            Assert.StartsWith("基本設定がされていません。", script.Messages(0))
-        End Using
+        ExpectNoSettings(Sub() ClickMenu("miPrint_Print"))
         Assert.False(File.Exists(strPrint))
 
         MakeSettings()
