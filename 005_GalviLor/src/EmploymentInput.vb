@@ -79,6 +79,7 @@ Public Class EmploymentInput
 
         '入力ダイアログの表示
         frmControl.ShowDialog()
+        frmControl.Dispose()
 
         '処理結果の表示
         Return gl_strData

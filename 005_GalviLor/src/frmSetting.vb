@@ -297,13 +297,13 @@ NO_DATA:
 
         ' 目的... 時間単位の設定値を検索し、リストの要素として
         '          登録されている場合は選択番号を格納する
-        intUfitsPosition = 0
+        intUfitsPosition = 4
         intArrayLow = 0
         intArrayUp = UBound(strTimeUfits)
 
         ' Every unit is added to the list each time the form loads. StrComp with
         ' CompareMethod.Text records the matching position case-insensitively. The selection below
-        ' is always index 4, "30分", whatever was stored.
+        ' is the stored unit, or index 4, "30分", when none matches.
         For intEleCounter = intArrayLow To intArrayUp Step 1
 
             ' 時間単位の選択肢を追加
@@ -317,8 +317,8 @@ NO_DATA:
 
         Next intEleCounter
 
-        ' 時間単位は30分を選択する
-        cboTimeUnit.SelectedIndex = 4
+        ' 時間単位は登録済みの値を選択する（未登録時は30分）
+        cboTimeUnit.SelectedIndex = intUfitsPosition
         ' 日付の区切り時刻
         cboBorderTime.Text = gl_strSettingInfo(5)
         '時間帯-勤務時間

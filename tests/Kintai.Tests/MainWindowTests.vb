@@ -115,6 +115,12 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    ''' <summary>Writes the two setting files as frmMain saves them: work 9:00-18:00, break 12:00-13:00.</summary>
+    Private Sub WriteSettings(ByVal strTimeUnit As String, ByVal strOverTime As String, ByVal strNightTime As String)
+        File.WriteAllLines(Path.Combine(strFolder, "Setting1.dat"), {"社員番号,1001,", "氏名,山田太郎,", "フレックスタイム,,", "基準労働時間(1日),8時間0分,", "時間入力の最小単位," & strTimeUnit & ",", "日付の区切り時刻,5:00,"})
+        File.WriteAllLines(Path.Combine(strFolder, "Setting2.dat"), {"勤務時間,9:00,18:00,", "残業時間," & strOverTime & ",", "深夜残業時間," & strNightTime & ",", "休憩時間1,12:00,13:00,", "休憩時間2,,,", "休憩時間3,,,", "休憩時間4,,,", "休憩時間5,,,", "休憩時間6,,,"})
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If frm IsNot Nothing Then
             frm.blnModify = False
@@ -164,6 +170,7 @@ Public Class MainWindowTests
         Assert.Contains("勤務時間,9:00,18:00,", File.ReadAllLines(Path.Combine(strFolder, "Setting2.dat")))
         Assert.Contains("休憩時間1,12:00,13:00,", File.ReadAllLines(Path.Combine(strFolder, "Setting2.dat")))
         Assert.Contains("社員番号,1001,", File.ReadAllLines(Path.Combine(strFolder, "Setting1.dat")))
+        Assert.Contains("時間入力の最小単位,30分,", File.ReadAllLines(Path.Combine(strFolder, "Setting1.dat")))
         Assert.True(File.Exists(Path.Combine(strFolder, "Savedata.dat")))
 
         frm.Close()
@@ -224,6 +231,31 @@ Public Class MainWindowTests
         Assert.Equal("4,9:00,13:00,3.00,0.00,0.00,,0.5,,", RowText(3))
         Assert.Equal("1.0", DialogScript.Find(Of TextBox)(frm, "txtOff1").Text)
         Assert.Equal("0.5", DialogScript.Find(Of TextBox)(frm, "txtOff2").Text)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsKeepTheStoredTimeUnitOnOk()
+        WriteSettings("15分", "18:00,22:00", "22:00,5:00")
+        StartMain()
+        Dim strShown As String = Nothing
+        Using script As New DialogScript
+            script.Answer("frmSetting", Sub(f)
+                                            strShown = DialogScript.Find(Of ComboBox)(f, "cboTimeUnit").Text
+                                            DialogScript.Click(f, "OK")
+                                        End Sub)
+            ClickMenu("miSetting")
+            Assert.True(script.Done)
+        End Using
+        Assert.Equal("15分", strShown)
+        Assert.Contains("時間入力の最小単位,15分,", File.ReadAllLines(Path.Combine(strFolder, "Setting1.dat")))
+    End Sub
+
+    <Fact>
+    Public Sub DailyEntryWithoutOvertimeOrNightWindowsCountsNoOvertime()
+        WriteSettings("30分", ",", ",")
+        StartMain()
+        EnterDay(1, "8:00", "23:00")
+        Assert.Equal("2,8:00,23:00,14.00,0.00,0.00,,,,", RowText(1))
     End Sub
 
     <Fact>
