@@ -70,6 +70,7 @@ Public Class frmMain
         If System.Diagnostics.Process.GetProcessesByName(myProcessName).Length > 1 Then
             ' Another process with the same name is already running, so this form closes.
             Me.Close()
+            Exit Sub
         End If
 
         Dim obj As Renmelix_Sample.MO_Call_Sample_Check
@@ -701,12 +702,12 @@ Public Class frmMain
         '
         '時間外勤務計算領域（ここから）
         '
-        dteWorkStart = CDate(MO_MakeDateAndTime(MO_GetTimeSetting(0, 0), True))          '補助計算用に勤務時間の情報を取得する
-        dteWorkEnd = CDate(MO_MakeDateAndTime(MO_GetTimeSetting(0, 1), False))
-        dteBothStart = CDate(MO_MakeDateAndTime(MO_GetTimeSetting(1, 0), True))          '残業時間計算処理（ここから）
-        dteBothEnd = CDate(MO_MakeDateAndTime(MO_GetTimeSetting(1, 1), False))
-        dteNightCalcStart = CDate(MO_MakeDateAndTime(MO_GetTimeSetting(2, 0), True))     '深夜残業時間の情報を取得する
-        dteNightCalcEnd = CDate(MO_MakeDateAndTime(MO_GetTimeSetting(2, 1), False))
+        dteWorkStart = MO_MakeDateAndTime(MO_GetTimeSetting(0, 0), True)          '補助計算用に勤務時間の情報を取得する
+        dteWorkEnd = MO_MakeDateAndTime(MO_GetTimeSetting(0, 1), False)
+        dteBothStart = MO_MakeDateAndTime(MO_GetTimeSetting(1, 0), True)          '残業時間計算処理（ここから）
+        dteBothEnd = MO_MakeDateAndTime(MO_GetTimeSetting(1, 1), False)
+        dteNightCalcStart = MO_MakeDateAndTime(MO_GetTimeSetting(2, 0), True)     '深夜残業時間の情報を取得する
+        dteNightCalcEnd = MO_MakeDateAndTime(MO_GetTimeSetting(2, 1), False)
         If IsDate(dteBothStart) And IsDate(dteBothEnd) Then         '時間外労働が存在する場合
             ' DateDiff(a, b) is b minus a in minutes. There is no overtime when the shift ends at
             ' or before the window opens, or starts at or after it closes.
