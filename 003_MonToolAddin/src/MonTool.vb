@@ -324,11 +324,12 @@ Option Explicit On
         Return iCount
 
 FileError:
-        ' Error 53 is "file not found", and only that error shows a message. Every error returns
-        ' 0.
+        ' Error 53 is "file not found", and only that error shows a message. Every error closes
+        ' the file, if it was opened, and returns 0.
         If Err.Number = 53 Then
             MsgBox(strFileName & "が見つかりません。")
         End If
+        FileClose(iFileNo)
 
         MO_ReadTextData = iReturn
 
@@ -383,7 +384,7 @@ FileError:
 
         '初期値：空白に設定
         strReturn = ""
-        If CStr(strData) = "" Then
+        If IsDBNull(strData) OrElse CStr(strData) = "" Then
             MO_ChangeStringAndYen = strReturn
             Exit Function
         End If

@@ -66,6 +66,7 @@ Public Class MonToolTests
         Assert.Equal("1234567", objTool.MO_ChangeStringAndYen("1234567", False))
         Assert.Equal("", objTool.MO_ChangeStringAndYen("0", False))
         Assert.Equal("", objTool.MO_ChangeStringAndYen("", True))
+        Assert.Equal("", objTool.MO_ChangeStringAndYen(DBNull.Value, True))
     End Sub
 
     <Fact>
@@ -94,6 +95,10 @@ Public Class MonToolTests
         Dim strRead() As String = Nothing
         Assert.Equal(3, objTool.MO_ReadTextData(strFile, strRead, 10))
         Assert.Equal(strData, strRead.Take(3))
+
+        ' More lines than the array holds: 0, and the file is closed again.
+        Assert.Equal(0, objTool.MO_ReadTextData(strFile, strRead, 1))
+        Assert.Equal(1, objTool.MO_WriteTextData(strFile, strData, 1))
     End Sub
 
 End Class
