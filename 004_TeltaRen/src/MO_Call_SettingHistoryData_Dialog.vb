@@ -49,6 +49,7 @@ Option Explicit On
         gl_iHistoryData = myReadTextData(strwork, gl_strHistoryData, gl_strErrorInfo)
 
         frmHistory.ShowDialog()
+        frmHistory.Dispose()
 
         HistoryData = gl_strHistoryData
         MO_Call_Dialog = HistoryData
