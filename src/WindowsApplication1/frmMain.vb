@@ -37,11 +37,8 @@ Public Class frmMain
         Dim intAnswer As Integer
 
         If blnModify Then '更新アリの場合
-            ' The flags add up to 3 and 48. OkCancel (1) Or AbortRetryIgnore (2) gives 3, which
-            ' shows the Yes/No/Cancel buttons that the Select Case below tests. Critical (16) Or
-            ' Question (32) gives 48, which shows the exclamation icon.
             intAnswer = MsgBox("データが更新されています。" & vbCr & _
-                "終了する前に保存しますか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+                "終了する前に保存しますか？", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Exclamation)
             Select Case intAnswer
                 Case MsgBoxResult.Yes
                     ' Only the month file is saved here.
@@ -212,9 +209,7 @@ Public Class frmMain
 
         strTitle = "データの削除"
         strMsg = "選択した情報が削除されます。よろしいですか？"
-        ' OkCancel Or Critical Or Question is 1 Or 16 Or 32 = 49, so the box shows OK and Cancel
-        ' with the exclamation icon.
-        If MsgBox(strMsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, strTitle) = MsgBoxResult.Cancel Then Exit Sub
+        If MsgBox(strMsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Exclamation, strTitle) = MsgBoxResult.Cancel Then Exit Sub
 
         blnFlag = False
         intCount = 0
@@ -242,9 +237,8 @@ Public Class frmMain
 
         strTitle = "データのクリア"
         strMsg = "表示されている情報が全てクリアされます。" & vbCr & "よろしいですか？"
-        ' The flags combine to 49, so the box shows OK and Cancel with the exclamation icon, and
-        ' only Cancel stops the clear.
-        If MsgBox(strMsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, strTitle) = MsgBoxResult.Cancel Then
+        ' Only Cancel stops the clear.
+        If MsgBox(strMsg, MsgBoxStyle.OkCancel Or MsgBoxStyle.Exclamation, strTitle) = MsgBoxResult.Cancel Then
             Exit Sub
         End If
 
@@ -791,10 +785,8 @@ Public Class frmMain
         If intYear < 2006 Or intYear > 2012 Then Exit Sub
 
         If blnModify Then                                                                           '更新アリの場合
-            ' The flags combine the same way as on close: 1 Or 2 = 3 shows Yes/No/Cancel, and 16
-            ' Or 32 = 48 shows the exclamation icon.
             intAnswer = MsgBox("データが更新されています。" & vbCr & _
-                                    "対象月を変更する前に保存しますか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+                                    "対象月を変更する前に保存しますか？", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Exclamation)
             Select Case intAnswer
                 Case MsgBoxResult.Yes
                     ' Only the month file is written here, not the settings or Savedata.dat.
