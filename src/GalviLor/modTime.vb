@@ -141,8 +141,7 @@ Module modTime
 					MO_CheckHoliday = True
 				If myDay = 23 Or myDay = 24 And myMyDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
-				' 3 is vbTuesday.
-				If myDay = 22 And myMyDayOfWeek = 3 Then _
+				If myDay = 22 And myMyDayOfWeek = vbTuesday Then _
 					MO_CheckHoliday = True
 			Case 10
 				If myMyDayOfWeek = vbMonday And (myDay + 6) \ 7 = 2 Then _

@@ -162,8 +162,7 @@ Option Explicit On
         intDay = Day(myDate)       '日（日付）取得
         intWeek = Weekday(myDate, FirstDayOfWeek.Sunday)    '曜日取得（１：日......７：土）
         ' intDayWeek is which occurrence of the weekday this is in the month: days 1-7 give 1,
-        ' 8-14 give 2, and 15-21 give 3. For example, day 15 gives (15+6)\7 = 3. intWeek 2 is
-        ' Monday.
+        ' 8-14 give 2, and 15-21 give 3. For example, day 15 gives (15+6)\7 = 3.
         intDayWeek = (intDay + 6) \ 7     '日（曜日）取得
 
         '＜＜＜＜ｓｗｉｔｃｈ分岐＞＞＞＞
@@ -171,19 +170,19 @@ Option Explicit On
             Case 1      '１月の場合
                 '　１日または１日が日曜日の場合、2日が月曜日
                 '　または日曜日が第２週の場合、月曜日が休日
-                If intDay = 1 Or (intDay = 2 And intWeek = 2) Or (intWeek = 2 And intDayWeek = 2) Then
+                If intDay = 1 Or (intDay = 2 And intWeek = vbMonday) Or (intWeek = vbMonday And intDayWeek = 2) Then
                     blnReturn = True
                 End If
             Case 2      '２月の場合
-                If intDay = 11 Or (intDay = 12 And intWeek = 2) Then
+                If intDay = 11 Or (intDay = 12 And intWeek = vbMonday) Then
                     blnReturn = True
                 End If
             Case 3      '3月の場合
-                If intDay = 21 Or (intDay = 22 And intWeek = 2) Then
+                If intDay = 21 Or (intDay = 22 And intWeek = vbMonday) Then
                     blnReturn = True
                 End If
             Case 4      '4月の場合
-                If intDay = 29 Or (intDay = 30 And intWeek = 2) Then
+                If intDay = 29 Or (intDay = 30 And intWeek = vbMonday) Then
                     blnReturn = True
                 End If
             Case 5      '5月の場合
@@ -192,39 +191,39 @@ Option Explicit On
                     blnReturn = True
                 ElseIf intDay = 4 Then
                     blnReturn = True
-                ElseIf intDay = 5 Or (intDay = 6 And intWeek = 2) Then
+                ElseIf intDay = 5 Or (intDay = 6 And intWeek = vbMonday) Then
                     blnReturn = True
                 End If
             Case 6      '6月の場合 
                 '　なし
             Case 7      '7月の場合 
                 '　第３月曜日（15日～21日の月曜日）
-                If intWeek = 2 And intDayWeek = 3 Then
+                If intWeek = vbMonday And intDayWeek = 3 Then
                     blnReturn = True
                 End If
             Case 8      '8月の場合
                 '　なし
             Case 9      '9月の場合
                 '　第３月曜日、または23日（23日が日曜日の場合、24日の月曜日）、または22日が火曜日の場合
-                If (intWeek = 2 And intDayWeek = 3) Then
+                If (intWeek = vbMonday And intDayWeek = 3) Then
                     blnReturn = True
-                ElseIf (intDay = 23) Or (intDay = 24 And intWeek = 2) Then
+                ElseIf (intDay = 23) Or (intDay = 24 And intWeek = vbMonday) Then
                     blnReturn = True
-                ElseIf (intDay = 22 And intWeek = 3) Then
+                ElseIf (intDay = 22 And intWeek = vbTuesday) Then
                     blnReturn = True
                 End If
             Case 10      '10月の場合
-                If (intWeek = 2 And intDayWeek = 2) Then      '第２月曜日の場合
+                If (intWeek = vbMonday And intDayWeek = 2) Then      '第２月曜日の場合
                     blnReturn = True
                 End If
             Case 11      '11月の場合
-                If (intDay = 3) Or (intDay = 4 And intWeek = 2) Then
+                If (intDay = 3) Or (intDay = 4 And intWeek = vbMonday) Then
                     blnReturn = True
-                ElseIf (intDay = 23) Or (intDay = 24 And intWeek = 2) Then
+                ElseIf (intDay = 23) Or (intDay = 24 And intWeek = vbMonday) Then
                     blnReturn = True
                 End If
             Case 12     '12月の場合 
-                If (intDay = 23) Or (intDay = 24 And intWeek = 2) Then
+                If (intDay = 23) Or (intDay = 24 And intWeek = vbMonday) Then
                     blnReturn = True
                 End If
             Case Else

@@ -82,26 +82,25 @@ Module modTime
         ' Only month, day and weekday are checked, so the same days are marked in any year.
         intMonth = Month(CDate(myDate))
         intDay = Day(CDate(myDate))
-        ' Weekday counts Sunday as 1, so 2 is Monday.
         intWeek = Weekday(CDate(myDate))
         Select Case intMonth
             Case 1
                 ' A fixed day counts, and so does the following day when it is a Monday.
-                If intDay = 1 Or (intDay = 2 And intWeek = 2) Then
+                If intDay = 1 Or (intDay = 2 And intWeek = vbMonday) Then
                     blnHoliday = True
-                ElseIf intWeek = 2 And ((intDay + 6) \ 7) = 2 Then
+                ElseIf intWeek = vbMonday And ((intDay + 6) \ 7) = 2 Then
                     blnHoliday = True
                 End If
             Case 2
-                If intDay = 11 Or (intDay = 12 And intWeek = 2) Then
+                If intDay = 11 Or (intDay = 12 And intWeek = vbMonday) Then
                     blnHoliday = True
                 End If
             Case 3
-                If intDay = 21 Or (intDay = 22 And intWeek = 2) Then
+                If intDay = 21 Or (intDay = 22 And intWeek = vbMonday) Then
                     blnHoliday = True
                 End If
             Case 4
-                If intDay = 29 Or (intDay = 30 And intWeek = 2) Then
+                If intDay = 29 Or (intDay = 30 And intWeek = vbMonday) Then
                     blnHoliday = True
                 End If
             Case 5
@@ -109,36 +108,36 @@ Module modTime
                     blnHoliday = True
                 ElseIf intDay = 4 Then
                     blnHoliday = True
-                ElseIf intDay = 5 Or (intDay = 6 And intWeek = 2) Then
+                ElseIf intDay = 5 Or (intDay = 6 And intWeek = vbMonday) Then
                     blnHoliday = True
                 End If
             ' June and August have no holidays.
             Case 6
             Case 7
-                If intWeek = 2 And ((intDay + 6) \ 7) = 3 Then
+                If intWeek = vbMonday And ((intDay + 6) \ 7) = 3 Then
                     blnHoliday = True
                 End If
             Case 8
             Case 9
-                If intWeek = 2 And ((intDay + 6) \ 7) = 3 Then
+                If intWeek = vbMonday And ((intDay + 6) \ 7) = 3 Then
                     blnHoliday = True
-                ElseIf intDay = 23 Or (intDay = 24 And intWeek = 2) Then
+                ElseIf intDay = 23 Or (intDay = 24 And intWeek = vbMonday) Then
                     blnHoliday = True
-                ElseIf intDay = 22 And intWeek = 3 Then
+                ElseIf intDay = 22 And intWeek = vbTuesday Then
                     blnHoliday = True
                 End If
             Case 10
-                If intWeek = 2 And ((intDay + 6) \ 7) = 2 Then
+                If intWeek = vbMonday And ((intDay + 6) \ 7) = 2 Then
                     blnHoliday = True
                 End If
             Case 11
-                If intDay = 3 Or (intDay = 4 And intWeek = 2) Then
+                If intDay = 3 Or (intDay = 4 And intWeek = vbMonday) Then
                     blnHoliday = True
-                ElseIf intDay = 23 Or (intDay = 24 And intWeek = 2) Then
+                ElseIf intDay = 23 Or (intDay = 24 And intWeek = vbMonday) Then
                     blnHoliday = True
                 End If
             Case 12
-                If intDay = 23 Or (intDay = 24 And intWeek = 2) Then
+                If intDay = 23 Or (intDay = 24 And intWeek = vbMonday) Then
                     blnHoliday = True
                 End If
         End Select

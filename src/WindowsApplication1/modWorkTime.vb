@@ -120,9 +120,9 @@ Module modWorkTime
                     .Items(i - 1).Text = ""
                 ElseIf MO_CheckHoliday(myDate) Then
                     .Items(i - 1).ForeColor = Color.Red
-                ElseIf intWeek = 7 Then
+                ElseIf intWeek = vbSaturday Then
                     .Items(i - 1).ForeColor = Color.Blue
-                ElseIf intWeek = 1 Then
+                ElseIf intWeek = vbSunday Then
                     .Items(i - 1).ForeColor = Color.Red
                 End If
                 myDate = DateAdd(DateInterval.Day, 1, myDate)
