@@ -10,15 +10,15 @@ Public Class frmChangeMonth
     '*            戻り値を設定した後に、フォームをクローズする。
     '********************************************************************
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Dim lngYearMonth(1) As Integer
+        Dim intYearMonth(1) As Integer
 
         '年月の取得
-        lngYearMonth(0) = CInt(cboYear.Text)
-        lngYearMonth(1) = CInt(cboMonth.Text)
+        intYearMonth(0) = CInt(cboYear.Text)
+        intYearMonth(1) = CInt(cboMonth.Text)
 
         ' OK puts a new array in Tag, so the caller's array is left untouched. Cancel leaves Tag
         ' as it was.
-        Me.Tag = lngYearMonth
+        Me.Tag = intYearMonth
 
         '戻り値の設定
         Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -43,40 +43,40 @@ Public Class frmChangeMonth
     '*  機能　：　ロード完了時処理
     '*  説明　：　現在の月を表示する。
     '********************************************************************
-    Private Sub frmMove_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmChangeMonth_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         ' Tag must already hold an Integer array with at least two elements. If Tag is Nothing,
         ' reading index 0 throws.
-        Dim lngYearMonth(1) As Integer
-        Dim lngCurrent As Integer
+        Dim intYearMonth(1) As Integer
+        Dim intCurrent As Integer
         Dim lngSelect(1) As Long
 
         '表示する年月の値を取得する。
-        lngYearMonth = Me.Tag
+        intYearMonth = Me.Tag
 
         'セレクトボックスに値をセットする。
         'Year
-        lngCurrent = 0
+        intCurrent = 0
         ' Only the years 2006 to 2012 are offered, so 2010 selects index 4. A year outside this
         ' range falls back to 2006.
         For i = 2006 To 2012
             cboYear.Items.Add(CStr(i))
-            If i = lngYearMonth(0) Then
-                lngCurrent = i - 2006
+            If i = intYearMonth(0) Then
+                intCurrent = i - 2006
             End If
         Next
-        cboYear.SelectedIndex = lngCurrent
+        cboYear.SelectedIndex = intCurrent
 
         'Month
-        lngCurrent = 0
+        intCurrent = 0
         ' Month 7 selects index 6. A month outside 1 to 12 falls back to 1.
         For i = 1 To 12
             cboMonth.Items.Add(CStr(i))
-            If i = lngYearMonth(1) Then
-                lngCurrent = i - 1
+            If i = intYearMonth(1) Then
+                intCurrent = i - 1
             End If
         Next
-        cboMonth.SelectedIndex = lngCurrent
+        cboMonth.SelectedIndex = intCurrent
 
 
     End Sub

@@ -258,9 +258,9 @@ NO_DATA:
         ' The instance created here is replaced by Me.Tag on the next line, so the settings shown
         ' come from the object the caller passed in, not from a fresh ClassSetting.
         Dim objClass As New ClassSetting
-        Dim strTimeUfits() As String
+        Dim strTimeUnits() As String
         Dim intEleCounter As Integer
-        Dim intUfitsPosition As Integer
+        Dim intUnitPosition As Integer
         Dim strWorkTimeTmp As String
         Dim strTemp() As String
         Dim intArrayLow As Integer
@@ -293,13 +293,13 @@ NO_DATA:
         End If
 
         ' 6種類を要素に含んだ配列を生成し、後でfor文で働かせる
-        strTimeUfits = {"1分", "5分", "10分", "15分", "30分", "60分"}
+        strTimeUnits = {"1分", "5分", "10分", "15分", "30分", "60分"}
 
         ' 目的... 時間単位の設定値を検索し、リストの要素として
         '          登録されている場合は選択番号を格納する
-        intUfitsPosition = 4
+        intUnitPosition = 4
         intArrayLow = 0
-        intArrayUp = UBound(strTimeUfits)
+        intArrayUp = UBound(strTimeUnits)
 
         ' Every unit is added to the list each time the form loads. StrComp with
         ' CompareMethod.Text records the matching position case-insensitively. The selection below
@@ -307,18 +307,18 @@ NO_DATA:
         For intEleCounter = intArrayLow To intArrayUp Step 1
 
             ' 時間単位の選択肢を追加
-            cboTimeUnit.Items.Add(strTimeUfits(intEleCounter))
+            cboTimeUnit.Items.Add(strTimeUnits(intEleCounter))
 
             ' 登録情報と選択肢内容が一致する場合、
             ' 選択番号を格納
-            If StrComp(gl_strSettingInfo(4), strTimeUfits(intEleCounter), CompareMethod.Text) = 0 Then
-                intUfitsPosition = intEleCounter
+            If StrComp(gl_strSettingInfo(4), strTimeUnits(intEleCounter), CompareMethod.Text) = 0 Then
+                intUnitPosition = intEleCounter
             End If
 
         Next intEleCounter
 
         ' 時間単位は登録済みの値を選択する（未登録時は30分）
-        cboTimeUnit.SelectedIndex = intUfitsPosition
+        cboTimeUnit.SelectedIndex = intUnitPosition
         ' 日付の区切り時刻
         cboBorderTime.Text = gl_strSettingInfo(5)
         '時間帯-勤務時間

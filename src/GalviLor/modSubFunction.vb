@@ -32,7 +32,7 @@ Module modSubFunction
 	End Function
 	
 	
-	Public Function CheckTimeError(ByVal srtBegin As String, ByVal strEnd As String) As Boolean
+	Public Function CheckTimeError(ByVal strBegin As String, ByVal strEnd As String) As Boolean
 		' **********************************************************
 		' 関 数 名 | CheckTimeError
 		' 機    能 | 始まり終わりのチェック（時間の重なり、同じ時間）
@@ -50,16 +50,16 @@ Module modSubFunction
 		CheckTimeError = True
 		
 		' Both empty means nothing to check; the result stays True.
-		If srtBegin = "" And strEnd = "" Then
+		If strBegin = "" And strEnd = "" Then
 		Else
 			' Identical times are rejected before any date is built.
-			If srtBegin = strEnd Then
+			If strBegin = strEnd Then
 				CheckTimeError = False
 			Else
 				objMonTool = New MonToolAddin.MonTool
 				
 				With objMonTool
-					strDateAndTime1 = MO_MakeDateAndTime(srtBegin, True)
+					strDateAndTime1 = MO_MakeDateAndTime(strBegin, True)
 					' False lets an end time equal to the boundary roll to the next day.
 					strDateAndTime2 = MO_MakeDateAndTime(strEnd, False)
 					If .MO_CheckTimeError(strDateAndTime1, strDateAndTime2) = False Then

@@ -97,63 +97,63 @@ Module modTime
 		' 補    足 |
 		Dim myMonth As Integer
 		Dim myDay As Integer
-		Dim myMyDayOfWeek As Integer
+		Dim myDayOfWeek As Integer
 		
 		
 		MO_CheckHoliday = False
 		myMonth = Month(myDate)
 		myDay = Day(myDate)
-		myMyDayOfWeek = Weekday(myDate)
+		myDayOfWeek = Weekday(myDate)
 		
 		Select Case myMonth
 			Case 1
 				' And binds tighter than Or: day 1 always, day 2 only on Monday.
-				If myDay = 1 Or myDay = 2 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 1 Or myDay = 2 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
 				
 				' True for days 8 to 14, so the second Monday.
-				If myMyDayOfWeek = vbMonday And (myDay + 6) \ 7 = 2 Then _
+				If myDayOfWeek = vbMonday And (myDay + 6) \ 7 = 2 Then _
 					MO_CheckHoliday = True
 				
 			Case 2
-				If myDay = 11 Or myDay = 12 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 11 Or myDay = 12 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
 			Case 3
-				If myDay = 21 Or myDay = 22 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 21 Or myDay = 22 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
 			Case 4
-				If myDay = 29 Or myDay = 30 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 29 Or myDay = 30 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
 			Case 5
 				'GW
 				If myDay = 3 Then MO_CheckHoliday = True
 				If myDay = 4 Then MO_CheckHoliday = True
-				If myDay = 5 Or myDay = 6 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 5 Or myDay = 6 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
 			' No rule for June or August; they never return True.
 			Case 6
 			Case 7
-				If myMyDayOfWeek = vbMonday And (myDay + 6) \ 7 = 3 Then _
+				If myDayOfWeek = vbMonday And (myDay + 6) \ 7 = 3 Then _
 					MO_CheckHoliday = True
 			Case 8
 			Case 9
-				If myMyDayOfWeek = vbMonday And (myDay + 6) \ 7 = 3 Then _
+				If myDayOfWeek = vbMonday And (myDay + 6) \ 7 = 3 Then _
 					MO_CheckHoliday = True
-				If myDay = 23 Or myDay = 24 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 23 Or myDay = 24 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
-				If myDay = 22 And myMyDayOfWeek = vbTuesday Then _
+				If myDay = 22 And myDayOfWeek = vbTuesday Then _
 					MO_CheckHoliday = True
 			Case 10
-				If myMyDayOfWeek = vbMonday And (myDay + 6) \ 7 = 2 Then _
+				If myDayOfWeek = vbMonday And (myDay + 6) \ 7 = 2 Then _
 					MO_CheckHoliday = True
 				
 			Case 11
-				If myDay = 3 Or myDay = 4 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 3 Or myDay = 4 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
-				If myDay = 23 Or myDay = 24 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 23 Or myDay = 24 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
 			Case 12
-				If myDay = 23 Or myDay = 24 And myMyDayOfWeek = vbMonday Then _
+				If myDay = 23 Or myDay = 24 And myDayOfWeek = vbMonday Then _
 					MO_CheckHoliday = True
 				
 				

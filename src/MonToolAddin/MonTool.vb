@@ -27,12 +27,12 @@ Option Explicit On
 
         Dim intHour As Integer
         Dim intMinute As Integer
-        Dim strUDTime As Date
+        Dim dteUDTime As Date
 
         ' TimeValue drops any date part and the seconds, so only the hour and minute are adjusted.
-        strUDTime = TimeValue(strTime)          '時刻データに変換
-        intHour = Hour(strUDTime)          '「時」取得
-        intMinute = Minute(strUDTime)      '「分」取得
+        dteUDTime = TimeValue(strTime)          '時刻データに変換
+        intHour = Hour(dteUDTime)          '「時」取得
+        intMinute = Minute(dteUDTime)      '「分」取得
         ' Example: "23:50" + 20 gives minute 70, which becomes 0:10. "0:10" - 30 gives minute -20,
         ' which becomes 23:40.
         intMinute = intMinute + lngUpDown  '指定時間（分数）を加減する
@@ -114,11 +114,11 @@ Option Explicit On
 
         Dim intHour As Integer
         Dim intMinute As Integer
-        Dim strAdTime As Date
+        Dim dteAdTime As Date
 
-        strAdTime = TimeValue(strTime)          '時刻データに変換
-        intHour = Hour(strAdTime)          '「時」取得
-        intMinute = Minute(strAdTime)      '「分」取得
+        dteAdTime = TimeValue(strTime)          '時刻データに変換
+        intHour = Hour(dteAdTime)          '「時」取得
+        intMinute = Minute(dteAdTime)      '「分」取得
 
         '＜＜＜＜条件分岐＞＞＞＞
         '　0分以外、かつ、単位時間が１分以外、かつ、割り切れない場合

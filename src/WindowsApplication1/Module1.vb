@@ -70,7 +70,7 @@ EEE:
 
     'テキストファイルのデータを置き換えする
     '返り値にテキストのファイル名をセットする
-    Public Function myReplaceData(ByVal strFileName As String, ByVal strData(,) As String, ByVal iDataNum As Integer, ByVal strErrorInfo() As String, ByVal strTartgetFile As String) As String
+    Public Function myReplaceData(ByVal strFileName As String, ByVal strData(,) As String, ByVal iDataNum As Integer, ByVal strErrorInfo() As String, ByVal strTargetFile As String) As String
         On Error GoTo EEE
         Dim strFileBuf() As String
         Dim i, j As Integer
@@ -109,7 +109,7 @@ EEE:
 
         '置き換えたファイルを保存する
         '置き換えたファイルを開く
-        FileOpen(1, strTartgetFile, OpenMode.Output, OpenAccess.Default, OpenShare.Default, 32000)
+        FileOpen(1, strTargetFile, OpenMode.Output, OpenAccess.Default, OpenShare.Default, 32000)
         'ファイルデータの書き込み
         For i = 0 To UBound(strFileBuf)
             PrintLine(1, strFileBuf(i))
@@ -117,7 +117,7 @@ EEE:
 
         '置き換えたファイルを閉じる
         FileClose(1)
-        myReplaceData = strTartgetFile
+        myReplaceData = strTargetFile
         Exit Function
 EEE:
         If Err.Number = 53 Then

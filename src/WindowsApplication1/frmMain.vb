@@ -19,19 +19,19 @@ Public Class frmMain
     Private intCurrentDay As Integer '現在入力されている年月
 
     Private Function CheckInitSetting() As Boolean
-        Dim retult As Boolean
+        Dim result As Boolean
 
-        retult = True
+        result = True
         If Not blnSettingData Then
             MsgBox("基本設定がされていません。" & vbCr & _
                     "基本設定を行ってから入力してください。", MsgBoxStyle.Exclamation)
             ' The setting dialog opens, but the result is still False, so the caller stops and the
             ' user must repeat the action.
-            retult = False
+            result = False
             Call ShowSettingDialog()
         End If
 
-        Return retult
+        Return result
     End Function
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim intAnswer As Integer
@@ -54,7 +54,7 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim retult, i As Integer
+        Dim result, i As Integer
         Dim ret As Boolean
         Dim strData() As String
         Dim strData2() As String
@@ -99,9 +99,9 @@ Public Class frmMain
         strFile = strPath & strFile
 
         '関数の呼び出し
-        retult = myReadTextData(strFile, strData, strTempData)
+        result = myReadTextData(strFile, strData, strTempData)
 
-        If retult Then        '読み込むデータが存在する場合
+        If result Then        '読み込むデータが存在する場合
             ' The first line has the form "year,month,". CInt fails if either field is not
             ' numeric.
             strData2 = Split(strData(0), ",")           '一行目のデータをカンマで区切って配列に格納
@@ -120,19 +120,19 @@ Public Class frmMain
         ' リストボックスに内容登録
         Call SetListData(intCurrentYear, intCurrentMonth)
 
-        Dim strDayTime(), strData_1() As String
-        ret = myReadSettingData(strDayTime, strData_1)
+        Dim strSetting1Data(), strSetting2Data() As String
+        ret = myReadSettingData(strSetting1Data, strSetting2Data)
 
         If ret Then
 
             For i = 0 To 5
-                strData3 = Split(strDayTime(i), ",")
+                strData3 = Split(strSetting1Data(i), ",")
                 ' Setting1 lines have the form "label,value,", so field 1 is the value.
                 strSettingInfo(i) = strData3(1)
             Next
 
             For i = 0 To 8
-                strData3 = Split(strData_1(i), ",")
+                strData3 = Split(strSetting2Data(i), ",")
                 ' Setting2 lines have the form "label,from,to,", and the two times are joined back
                 ' into one "from,to" slot. The line order must match SaveSettingData.
                 strSettingInfo(i + 6) = strData3(1) & "," & strData3(2)
@@ -286,7 +286,7 @@ Public Class frmMain
     ''' Builds keyword and value pairs for Format.html and writes Print.html or Preview.html in the
     ''' program folder. Returns False when no output path comes back.
     ''' </summary>
-    Private Function Create_Print_Data(ByVal blFlag As Boolean) As Boolean
+    Private Function Create_Print_Data(ByVal blnPrint As Boolean) As Boolean
         Dim intCount, i, intPrintDataCount As Integer
         Dim strFileFormat, strBrowseFile As String
         ' Each row takes nine pairs, and the month takes nine more. For 31 rows the upper bound is
@@ -417,7 +417,7 @@ Public Class frmMain
         strPrintData(intPrintDataCount, 1) = txtOff3.Text    '対応する置換後データ
 
         strFileFormat = My.Application.Info.DirectoryPath.ToString & "\Format.html"
-        If blFlag Then
+        If blnPrint Then
             strBrowseFile = My.Application.Info.DirectoryPath.ToString & "\Print.html"
         Else
             strBrowseFile = My.Application.Info.DirectoryPath.ToString & "\Preview.html"
@@ -586,11 +586,11 @@ Public Class frmMain
     '
     Private Sub MO_GetBreakTime()
         Dim i, j As Integer
-        Dim intArrFlag(1) As Boolean
+        Dim blnStartFlag(1) As Boolean
         Dim strData As String
 
-        intArrFlag(0) = True
-        intArrFlag(1) = False
+        blnStartFlag(0) = True
+        blnStartFlag(1) = False
 
         For i = 0 To UBound(BreakTime, 1)
             For j = 0 To UBound(BreakTime, 2)
@@ -600,7 +600,7 @@ Public Class frmMain
                 strData = MO_GetTimeSetting(3 + i, j)
                 ' A blank or single-space setting means the break slot is unused.
                 If strData <> "" And strData <> " " Then
-                    BreakTime(i, j) = MO_MakeDateAndTime(strData, intArrFlag(j))
+                    BreakTime(i, j) = MO_MakeDateAndTime(strData, blnStartFlag(j))
                 Else
                     BreakTime(i, j) = ""
                 End If
@@ -632,14 +632,14 @@ Public Class frmMain
     Public Function MO_MakeDateAndTime(ByRef hmm As String, ByVal blnStart As Boolean) As String
         Dim dteCounter As Date
         Dim strDate As String
-        Dim strBreakTime As Object
+        Dim strBorderTime As Object
 
         If hmm = "" Or hmm = " " Then
             MO_MakeDateAndTime = ""
             Exit Function
         End If
 
-        strBreakTime = MO_GetBorderTime()                   '区切り時間を取得
+        strBorderTime = MO_GetBorderTime()                   '区切り時間を取得
 
         ' The date comes from intCurrentDay, so intCurrentDay must be set to the day of the row
         ' being edited before any call. ShowInputDialog sets it first.
@@ -647,7 +647,7 @@ Public Class frmMain
         ' A time earlier than the day border belongs to the next calendar day, and so does an end
         ' time exactly on the border. With a border of 5:00 on 2010/3/31, "2:00" becomes "2010/4/1
         ' 2:00", while a start of "5:00" stays on 3/31. DateAdd carries the month and year over.
-        If DateDiff("n", strBreakTime, hmm) < 0 Or (strBreakTime = hmm And Not blnStart) Then
+        If DateDiff("n", strBorderTime, hmm) < 0 Or (strBorderTime = hmm And Not blnStart) Then
             dteCounter = DateAdd("d", 1, strDate)                                   'して計算する。よってここでは区切り時間より前の時刻の日付に一日追加
             strDate = Year(dteCounter) & "/" & Month(dteCounter) & "/" & Day(dteCounter)
         End If
