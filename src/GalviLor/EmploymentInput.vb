@@ -29,7 +29,6 @@ Public Class EmploymentInput
         ' Input reaches the dialog only through the gl_ globals set below, never through frmInput
         ' itself. The result is whatever gl_strData holds after the dialog closes.
         Dim frmControl As New frmInput
-        Dim pObj As ClassSetting
 
 
         '年月の受け渡し
@@ -58,24 +57,22 @@ Public Class EmploymentInput
         gl_strData = strData
 
         '設定情報の受け渡し
-        pObj = SettingInfo
         ' SettingInfo must not be Nothing, and gl_strSettingInfo needs 15 slots.
-        gl_strSettingInfo(0) = pObj.strNo
-        gl_strSettingInfo(1) = pObj.strName
-        gl_strSettingInfo(2) = pObj.strFlex
-        gl_strSettingInfo(3) = pObj.strStandardTime
-        gl_strSettingInfo(4) = pObj.strTimeUnit
-        gl_strSettingInfo(5) = pObj.strBorderTime
-        gl_strSettingInfo(6) = pObj.strWorkTime
-        gl_strSettingInfo(7) = pObj.strOverTime
-        gl_strSettingInfo(8) = pObj.strNightTime
-        gl_strSettingInfo(9) = pObj.strBreak1
-        gl_strSettingInfo(10) = pObj.strBreak2
-        gl_strSettingInfo(11) = pObj.strBreak3
-        gl_strSettingInfo(12) = pObj.strBreak4
-        gl_strSettingInfo(13) = pObj.strBreak5
-        gl_strSettingInfo(14) = pObj.strBreak6
-        pObj = Nothing
+        gl_strSettingInfo(0) = SettingInfo.strNo
+        gl_strSettingInfo(1) = SettingInfo.strName
+        gl_strSettingInfo(2) = SettingInfo.strFlex
+        gl_strSettingInfo(3) = SettingInfo.strStandardTime
+        gl_strSettingInfo(4) = SettingInfo.strTimeUnit
+        gl_strSettingInfo(5) = SettingInfo.strBorderTime
+        gl_strSettingInfo(6) = SettingInfo.strWorkTime
+        gl_strSettingInfo(7) = SettingInfo.strOverTime
+        gl_strSettingInfo(8) = SettingInfo.strNightTime
+        gl_strSettingInfo(9) = SettingInfo.strBreak1
+        gl_strSettingInfo(10) = SettingInfo.strBreak2
+        gl_strSettingInfo(11) = SettingInfo.strBreak3
+        gl_strSettingInfo(12) = SettingInfo.strBreak4
+        gl_strSettingInfo(13) = SettingInfo.strBreak5
+        gl_strSettingInfo(14) = SettingInfo.strBreak6
 
         '入力ダイアログの表示
         frmControl.ShowDialog()
@@ -93,20 +90,17 @@ Public Class EmploymentInput
     '**********************************
     Public Function MO_Call_SettingDialog(ByRef SettingInfo As ClassSetting) As Boolean
         Dim frmControl As New frmSetting
-        Dim pObj As New ClassSetting    '受け渡し用オブジェクト
 
         '設定情報の受け渡し
-        pObj = SettingInfo
         ' Tag carries the caller's own instance, not a copy.
-        frmControl.Tag = pObj
+        frmControl.Tag = SettingInfo
 
         If frmControl.ShowDialog = Windows.Forms.DialogResult.Cancel Then
             Return False
         Else
             ' Any result other than Cancel, including those not from OK, replaces SettingInfo with
             ' whatever the dialog left in Tag.
-            pObj = frmControl.Tag
-            SettingInfo = pObj  '処理結果の表示
+            SettingInfo = frmControl.Tag  '処理結果の表示
             Return True
         End If
 
@@ -135,10 +129,8 @@ Public Class EmploymentInput
             Return YearMonth
         Else
             ' On OK this is the new array built by the dialog.
-            YearMonth = frmControl.Tag
-
             '処理結果の表示
-            Return YearMonth
+            Return frmControl.Tag
         End If
 
     End Function

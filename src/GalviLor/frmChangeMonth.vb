@@ -47,9 +47,8 @@ Public Class frmChangeMonth
         Dim i As Integer
         ' Tag must already hold an Integer array with at least two elements. If Tag is Nothing,
         ' reading index 0 throws.
-        Dim intYearMonth(1) As Integer
+        Dim intYearMonth() As Integer
         Dim intCurrent As Integer
-        Dim lngSelect(1) As Long
 
         '表示する年月の値を取得する。
         intYearMonth = Me.Tag

@@ -255,16 +255,13 @@ NO_DATA:
     '   戻り値：：なし
     '-------------------------------------------------------------------------------
     Private Sub frmSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' The instance created here is replaced by Me.Tag on the next line, so the settings shown
-        ' come from the object the caller passed in, not from a fresh ClassSetting.
-        Dim objClass As New ClassSetting
+        ' The settings shown come from the object the caller passed in through Tag.
+        Dim objClass As ClassSetting
         Dim strTimeUnits() As String
         Dim intEleCounter As Integer
         Dim intUnitPosition As Integer
         Dim strWorkTimeTmp As String
         Dim strTemp() As String
-        Dim intArrayLow As Integer
-        Dim intArrayUp As Integer
 
 
         '起動処理
@@ -298,13 +295,11 @@ NO_DATA:
         ' 目的... 時間単位の設定値を検索し、リストの要素として
         '          登録されている場合は選択番号を格納する
         intUnitPosition = 4
-        intArrayLow = 0
-        intArrayUp = UBound(strTimeUnits)
 
         ' Every unit is added to the list each time the form loads. StrComp with
         ' CompareMethod.Text records the matching position case-insensitively. The selection below
         ' is the stored unit, or index 4, "30分", when none matches.
-        For intEleCounter = intArrayLow To intArrayUp Step 1
+        For intEleCounter = 0 To UBound(strTimeUnits)
 
             ' 時間単位の選択肢を追加
             cboTimeUnit.Items.Add(strTimeUnits(intEleCounter))

@@ -83,9 +83,7 @@ Module modSubFunction
 		
 		Dim strBorderTime As String
 		Dim d As Date
-		Dim i As Short
 		Dim strYMD As String
-		Dim strResult As String
 		
 		' A single space also counts as empty.
 		If hmm = "" Or hmm = " " Then
@@ -102,9 +100,7 @@ Module modSubFunction
 				d = DateAdd("d", 1, strYMD)
 				strYMD = Year(d) & "/" & Month(d) & "/" & Day(d)
 			End If
-			strResult = strYMD & " " & hmm
-			
-			MO_MakeDateAndTime = strResult
+			MO_MakeDateAndTime = strYMD & " " & hmm
 		End If
 		
 	End Function

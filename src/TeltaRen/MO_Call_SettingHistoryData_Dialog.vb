@@ -19,10 +19,8 @@ Option Explicit On
     Public Function MO_Call_Dialog(ByVal NewData() As String, ByVal HistoryFilePath As String, ByVal HistoryFileName As String) As String()
 
         Dim frmHistory As frmHistory
-        Dim HistoryData() As String
 
         frmHistory = New frmHistory
-        HistoryData = Nothing
 
         gl_strFilePath = HistoryFilePath
         gl_strFileName = HistoryFileName
@@ -40,19 +38,14 @@ Option Explicit On
             gl_strFilePath = gl_strFilePath & "\"
         End If
 
-        Dim strwork As String
-        strwork = gl_strFilePath & gl_strFileName
-
         ' These globals outlive each call, so they are cleared before reading.
         gl_strHistoryData = Nothing
-        gl_iHistoryData = 0
-        gl_iHistoryData = myReadTextData(strwork, gl_strHistoryData, gl_strErrorInfo)
+        gl_iHistoryData = myReadTextData(gl_strFilePath & gl_strFileName, gl_strHistoryData, gl_strErrorInfo)
 
         frmHistory.ShowDialog()
         frmHistory.Dispose()
 
-        HistoryData = gl_strHistoryData
-        MO_Call_Dialog = HistoryData
+        MO_Call_Dialog = gl_strHistoryData
 
     End Function
 

@@ -77,8 +77,7 @@ EEE:
         Dim strErr As String = Nothing
         ReDim strFileBuf(0)
 
-        ' Under Option Strict Off this stores "0", which is returned on error.
-        strErr = 0
+        strErr = "0"
 
         '置き換えるファイルを開く
         FileOpen(1, strFileName, OpenMode.Input, OpenAccess.Default, OpenShare.Default, 32000)

@@ -287,7 +287,7 @@ Public Class frmMain
     ''' program folder. Returns False when no output path comes back.
     ''' </summary>
     Private Function Create_Print_Data(ByVal blnPrint As Boolean) As Boolean
-        Dim intCount, i, intPrintDataCount As Integer
+        Dim intCount, intPrintDataCount As Integer
         Dim strFileFormat, strBrowseFile As String
         ' Each row takes nine pairs, and the month takes nine more. For 31 rows the upper bound is
         ' 31 * 9 + 8 = 287, which gives 288 slots, filled exactly.
@@ -609,10 +609,7 @@ Public Class frmMain
     End Sub
 
     Private Function MO_GetBorderTime() As String
-        Dim strData As String
-
-        strData = strSettingInfo(5)
-        MO_GetBorderTime = strData
+        MO_GetBorderTime = strSettingInfo(5)
     End Function
 
     Private Function MO_GetTimeSetting(ByVal intIndex As Integer, ByVal intFromOrTo As Integer) As String
@@ -664,7 +661,7 @@ Public Class frmMain
     Public Sub MO_CalcWorkingTime(ByRef strData() As String)
         Dim dteIn, dteOut, dteBothEnd, dteBothStart As Object
         Dim lngDayTime, lngCompTime, lngNightComp As Long
-        Dim dteCompTime, dteCompStart, dteCompEnd As Object
+        Dim dteCompStart, dteCompEnd As Object
         Dim dteWorkStart, dteWorkEnd As Object
         Dim dteNightCalcStart, dteNightCalcEnd As Object
 
@@ -678,9 +675,6 @@ Public Class frmMain
         '
         '出社・退社時刻を取得する（ここまで）
         '
-        '共通処理　区切り時間を取得（残業計算で必要）
-        dteCompTime = MO_GetBorderTime()
-
         '休憩時間を取得する
         Call MO_GetBreakTime()
 
@@ -934,8 +928,8 @@ Public Class frmMain
     '          2006/10/06 無駄な処理を削除
     '
     Private Sub SetListData(ByVal intYear As Integer, ByVal intMonth As Integer)
-        Dim i, intRet, intPlural As Integer
-        Dim strFile, strPath, strFileName, strTemp As String
+        Dim i, intPlural As Integer
+        Dim strFile, strPath, strFileName As String
         Dim strData(), strTempData(1) As String
 
         strPath = My.Application.Info.DirectoryPath.ToString
