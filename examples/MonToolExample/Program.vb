@@ -1,5 +1,5 @@
 ' Example: does the Office/VS host's part for the two Connect add-ins, then the VBA caller's part
-' for MonTool. Usage: MonToolExample.exe <input file>; each line of the file is a job and its
+' for MonTool. Usage: MonToolExample.exe <input file>; each line of the file names a MonTool call and its
 ' values, separated by commas, and each result is printed after its line.
 Module Program
 
